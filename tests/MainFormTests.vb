@@ -127,6 +127,20 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub PlaySoundPlaysTheFileBesideTheProgramAndSaysWhenItIsMissing()
+        Dim Sound As String = IO.Path.Combine(Application.StartupPath, "RF_beenden.wav")
+        Click(Form, "btnPlaySound")
+        Assert.Equal("", LogText(Form))
+        IO.File.Move(Sound, Sound & ".away")
+        Try
+            Click(Form, "btnPlaySound")
+        Finally
+            IO.File.Move(Sound & ".away", Sound)
+        End Try
+        Assert.Equal("Soundfile not exist: RF_beenden.wav" & vbCrLf, LogText(Form))
+    End Sub
+
+    <Fact>
     Public Sub CheckPinA1IsSavedAndReadBackWhenTheFormLoadsAgain()
         Dim Saved As Boolean = CType(Find(Form, "chk_Attend_PinA1"), CheckBox).Checked
         CType(Find(Form, "chk_Attend_PinA1"), CheckBox).Checked = Not Saved
