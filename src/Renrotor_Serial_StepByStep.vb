@@ -130,6 +130,11 @@ Public Class Renrotor_Serial_StepByStep
             End If
         End If
         If InStr(Answer, "x") > 0 Then
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 Message_FRM.Message1.Text = "### NOTAUS ###"
+                                                 Message_FRM.Message2.Text = "NotausReset"
+                                                 Message_FRM.Show()
+                                             End Sub))
         End If
     End Sub
     Private Sub Send_Click(sender As Object, e As EventArgs) Handles Send.Click
