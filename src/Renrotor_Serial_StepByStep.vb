@@ -138,7 +138,7 @@ Public Class Renrotor_Serial_StepByStep
         End If
     End Sub
     Private Sub Send_Click(sender As Object, e As EventArgs) Handles Send.Click
-        SP.Write(SendText.Text)
+        If SP.IsOpen Then SP.Write(SendText.Text) Else SendText.Text = "NOT CONNECTED"
         Comunication.AppendText("Send: " & SendText.Text & Chr(13) & Chr(10))
         Protocoll = Protocoll & "Send: " & SendText.Text & Chr(13) & Chr(10)
         SendText.Text = ""
@@ -252,7 +252,7 @@ Public Class Renrotor_Serial_StepByStep
 
         If InStr(Funktion, "getmagnetstate") > 0 Then
             Funktion += "0"
-            SP.Write(Funktion)
+            If SP.IsOpen Then SP.Write(Funktion)
             Threading.Thread.Sleep(500)
         Else
             If IsNumeric(Value) Then

@@ -13,9 +13,12 @@ Public Class MainFormTests
     End Function
 
     <Fact>
-    Public Sub WithNoBoardTheScanSaysNoConnection()
+    Public Sub WithNoBoardTheScanSaysNoConnectionAndSendSaysNotConnected()
         Dim Other As CyneDex.Renrotor_Serial_StepByStep = OpenMainForm(Nothing)
         Assert.Equal("No connection/Check Device", Find(Other, "ComPortInfo_lbl").Text)
+        Find(Other, "SendText").Text = "steppersetspeed/5"
+        Click(Other, "Send")
+        Assert.Equal("Send: NOT CONNECTED" & vbCrLf, LogText(Other))
     End Sub
 
     <Fact>
