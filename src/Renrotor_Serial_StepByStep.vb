@@ -99,37 +99,38 @@ Public Class Renrotor_Serial_StepByStep
     ''' This is raised on a thread other than the UI thread, so UI updates go through SetText.
     ''' </summary>
     Public Sub SP_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles SP.DataReceived
-        Answer = SP.ReadExisting.ToString
-        SetText(Answer)
+        Dim Reply As String = SP.ReadExisting.ToString
+        Answer = Reply
+        SetText(Reply)
 
         ' Only a reply read in one piece of exactly seven characters is parsed. Characters 3 to 6
         ' are the flags; for example "ms" plus any third character plus "1011" gives Checked1 and
         ' Init1 and Init2 True, Checked2 False.
-        If Answer.Length = 7 Then
-            If Answer.Substring(0, 2) = "ms" Then
-                If Answer.Substring(3, 1) = 1 Then
+        If Reply.Length = 7 Then
+            If Reply.Substring(0, 2) = "ms" Then
+                If Reply.Substring(3, 1) = 1 Then
                     MagnetChecked1 = True
                 Else
                     MagnetChecked1 = False
                 End If
-                If Answer.Substring(4, 1) = 1 Then
+                If Reply.Substring(4, 1) = 1 Then
                     MagnetChecked2 = True
                 Else
                     MagnetChecked2 = False
                 End If
-                If Answer.Substring(5, 1) = 1 Then
+                If Reply.Substring(5, 1) = 1 Then
                     MagnetInit1 = True
                 Else
                     MagnetInit1 = False
                 End If
-                If Answer.Substring(6, 1) = 1 Then
+                If Reply.Substring(6, 1) = 1 Then
                     MagnetInit2 = True
                 Else
                     MagnetInit2 = False
                 End If
             End If
         End If
-        If InStr(Answer, "x") > 0 Then
+        If InStr(Reply, "x") > 0 Then
             Me.BeginInvoke(New MethodInvoker(Sub()
                                                  Message_FRM.Message1.Text = "### NOTAUS ###"
                                                  Message_FRM.Message2.Text = "NotausReset"
@@ -148,8 +149,8 @@ Public Class Renrotor_Serial_StepByStep
         If e.KeyCode = Keys.Enter Then Send_Click(sender, e)
     End Sub
     ''' <summary>
-    ''' A reply is translated only when the whole chunk is exactly one of these codes. On the Invoke
-    ''' re-entry the translated text matches no case, so it is appended unchanged.
+    ''' A reply is translated only when the whole chunk is exactly one of these codes. On the
+    ''' BeginInvoke re-entry the translated text matches no case, so it is appended unchanged.
     ''' </summary>
     Private Sub SetText(ByVal text As String)
         ' InvokeRequired required compares the thread ID of the
@@ -172,7 +173,7 @@ Public Class Renrotor_Serial_StepByStep
 
         If Me.Comunication.InvokeRequired Then
             Dim d As New SetTextCallback(AddressOf SetText)
-            Me.Invoke(d, New Object(0) {text})
+            Me.BeginInvoke(d, New Object(0) {text})
 
 
         Else
@@ -352,9 +353,8 @@ Public Class Renrotor_Serial_StepByStep
 
     Dim blockmagnet As Boolean
     ''' <summary>
-    ''' The colours set below come from the previous poll. The reply handler calls SetText, which
-    ''' waits on Invoke until this tick returns, so it only updates the Magnet flags after the
-    ''' colours are painted.
+    ''' The reply handler sets the Magnet flags without waiting for the UI thread, so a reply that
+    ''' comes in during DoFunktion's sleep is painted by this tick.
     ''' </summary>
     Private Sub MagnetTimer_Tick(sender As Object, e As EventArgs) Handles MagnetTimer.Tick
         ' This guard skips a tick that arrives while an earlier one is still running.
@@ -552,9 +552,9 @@ Public Class Renrotor_Serial_StepByStep
 
         If chk_GetPowerState.Checked Then
             DoFunktion("getpowerstate", SendText.Text)
-            ' Answer is assigned in the reply handler before SetText waits for the UI thread, so
-            ' it already holds this poll's reply. A reply containing x counts as 0 and shows red;
-            ' for example 612 shows green and 480 red.
+            ' Answer is assigned in the reply handler during DoFunktion's sleep, so it already
+            ' holds this poll's reply. A reply containing x counts as 0 and shows red; for example
+            ' 612 shows green and 480 red.
             If InStr(Answer, "x") Then Answer = 0
             If Not IsNumeric(Answer) Then Answer = 0
             If Answer > 500 Then

@@ -34,4 +34,13 @@ Public Class MessageFormTests
         Raise(Notaus(), "OnKeyDown", New KeyEventArgs(Keys.Space))
         Assert.True(WaitFor(Function() MessageForms().Length = 0))
     End Sub
+
+    <Fact>
+    Public Sub AnXReplyToThePowerPollOpensTheMessageToo()
+        Raise(Notaus(), "OnClick", EventArgs.Empty)
+        Assert.True(WaitFor(Function() MessageForms().Length = 0))
+        Find(Form, "SendText").Text = "50"
+        CType(Find(Form, "chk_GetPowerState"), CheckBox).Checked = True
+        Assert.True(WaitFor(Function() MessageForms().Length > 0))
+    End Sub
 End Class
