@@ -35,8 +35,9 @@ Public Class Message_FRM
         ' Grows the font from 20 points in 2-point steps until the text spans 80% of the form
         ' width. The text must not be blank, or the loop never ends.
         While Fontausdehnung.Width < Me.Width * 0.8
-            Dim Font As New Font("Arial", Fontgroesse)
-            Fontausdehnung = TextRenderer.MeasureText(Message, Font)
+            Using Font As New Font("Arial", Fontgroesse)
+                Fontausdehnung = TextRenderer.MeasureText(Message, Font)
+            End Using
             Fontgroesse += 2
         End While
         Message1.Font = New Font(Message1.Font.Name, Fontgroesse, FontStyle.Bold)
@@ -47,8 +48,9 @@ Public Class Message_FRM
         ' Reset so that the second loop measures again.
         Fontausdehnung.Width = 0
         While Fontausdehnung.Width < Me.Width * 0.6
-            Dim Font As New Font("Arial", Fontgroesse)
-            Fontausdehnung = TextRenderer.MeasureText(Message, Font)
+            Using Font As New Font("Arial", Fontgroesse)
+                Fontausdehnung = TextRenderer.MeasureText(Message, Font)
+            End Using
             Fontgroesse += 2
         End While
         Message2.Font = New Font(Message2.Font.Name, Fontgroesse, FontStyle.Bold)
