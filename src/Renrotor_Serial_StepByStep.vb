@@ -305,7 +305,7 @@ Public Class Renrotor_Serial_StepByStep
         Else
             ' Non-numeric values are dropped silently: nothing is sent or logged.
             If IsNumeric(Value) Then
-                ' If the port cannot be reopened, the command is still logged as sent.
+                ' If the port cannot be reopened, NOT CONNECTED is logged in place of the command.
                 If Not SP.IsOpen Then
                     Try
                         SP.Open()
@@ -313,7 +313,7 @@ Public Class Renrotor_Serial_StepByStep
                     End Try
 
                 End If
-                If SP.IsOpen Then SP.Write(Funktion)
+                If SP.IsOpen Then SP.Write(Funktion) Else Funktion = "NOT CONNECTED"
 
                 Comunication.AppendText("Send: " & Funktion & Chr(13) & Chr(10))
                 Protocoll = Protocoll & "Send: " & Funktion & Chr(13) & Chr(10)
