@@ -47,7 +47,7 @@ Public Class Renrotor_Serial_StepByStep
         SP.Encoding = System.Text.Encoding.ASCII
         ComPort = CheckCom()
         If ComPort <> "" Then
-            SP.PortName = ComPort.ToString.ToUpper
+            SP.PortName = ComPort.ToUpper
             SP.Open()
         End If
         Me.Show()
@@ -99,7 +99,7 @@ Public Class Renrotor_Serial_StepByStep
     ''' This is raised on a thread other than the UI thread, so UI updates go through SetText.
     ''' </summary>
     Public Sub SP_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles SP.DataReceived
-        Dim Reply As String = SP.ReadExisting.ToString
+        Dim Reply As String = SP.ReadExisting
         Answer = Reply
         SetText(Reply)
 
@@ -640,9 +640,9 @@ Public Class Renrotor_Serial_StepByStep
     Private Sub Wait(ms As Integer)
         Answer = ""
         Dim StartTime As DateTime = DateTime.Now
-        Dim AngeforderteZeit As Long = CInt(DateTime.Now.Subtract(StartTime).TotalMilliseconds)
+        Dim AngeforderteZeit As Long = DateTime.Now.Subtract(StartTime).TotalMilliseconds
         Do While AngeforderteZeit < ms
-            AngeforderteZeit = CInt(DateTime.Now.Subtract(StartTime).TotalMilliseconds)
+            AngeforderteZeit = DateTime.Now.Subtract(StartTime).TotalMilliseconds
             Application.DoEvents()
             If Answer <> "" Then Exit Do
         Loop
