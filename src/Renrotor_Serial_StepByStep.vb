@@ -640,9 +640,9 @@ Public Class Renrotor_Serial_StepByStep
     Private Sub Wait(ms As Integer)
         Answer = ""
         Dim StartTime As DateTime = DateTime.Now
-        Dim AngeforderteZeit As Long = DateTime.Now.Subtract(StartTime).TotalMilliseconds
-        Do While AngeforderteZeit < ms
-            AngeforderteZeit = DateTime.Now.Subtract(StartTime).TotalMilliseconds
+        Dim VergangeneZeit As Long = DateTime.Now.Subtract(StartTime).TotalMilliseconds
+        Do While VergangeneZeit < ms
+            VergangeneZeit = DateTime.Now.Subtract(StartTime).TotalMilliseconds
             Application.DoEvents()
             If Answer <> "" Then Exit Do
         Loop
