@@ -140,8 +140,8 @@ Public Class Renrotor_Serial_StepByStep
     End Sub
     Private Sub Send_Click(sender As Object, e As EventArgs) Handles Send.Click
         If SP.IsOpen Then SP.Write(SendText.Text) Else SendText.Text = "NOT CONNECTED"
-        Comunication.AppendText("Send: " & SendText.Text & Chr(13) & Chr(10))
-        Protocoll = Protocoll & "Send: " & SendText.Text & Chr(13) & Chr(10)
+        Comunication.AppendText("Send: " & SendText.Text & vbCrLf)
+        Protocoll = Protocoll & "Send: " & SendText.Text & vbCrLf
         SendText.Text = ""
     End Sub
 
@@ -177,7 +177,7 @@ Public Class Renrotor_Serial_StepByStep
 
 
         Else
-            Me.Comunication.AppendText(text & Chr(13) & Chr(10))
+            Me.Comunication.AppendText(text & vbCrLf)
         End If
     End Sub
 
@@ -264,8 +264,8 @@ Public Class Renrotor_Serial_StepByStep
                 End If
                 Try
 
-                    Comunication.AppendText("Send: " & Funktion & Chr(13) & Chr(10))
-                    Protocoll = Protocoll & "Send: " & Funktion & Chr(13) & Chr(10)
+                    Comunication.AppendText("Send: " & Funktion & vbCrLf)
+                    Protocoll = Protocoll & "Send: " & Funktion & vbCrLf
                     Threading.Thread.Sleep(500)
                 Catch
                 End Try
@@ -288,8 +288,8 @@ Public Class Renrotor_Serial_StepByStep
                 My.Computer.Audio.Play(Application.StartupPath & "\" & Value.Trim, AudioPlayMode.WaitToComplete)
                 Exit Sub
             Else
-                Comunication.AppendText("Soundfile not exist: " & Value & Chr(13) & Chr(10))
-                Protocoll = Protocoll & "Soundfile not exist: " & Value & Chr(13) & Chr(10)
+                Comunication.AppendText("Soundfile not exist: " & Value & vbCrLf)
+                Protocoll = Protocoll & "Soundfile not exist: " & Value & vbCrLf
                 Exit Sub
             End If
         End If
@@ -315,8 +315,8 @@ Public Class Renrotor_Serial_StepByStep
                 End If
                 If SP.IsOpen Then SP.Write(Funktion) Else Funktion = "NOT CONNECTED"
 
-                Comunication.AppendText("Send: " & Funktion & Chr(13) & Chr(10))
-                Protocoll = Protocoll & "Send: " & Funktion & Chr(13) & Chr(10)
+                Comunication.AppendText("Send: " & Funktion & vbCrLf)
+                Protocoll = Protocoll & "Send: " & Funktion & vbCrLf
                 Threading.Thread.Sleep(500)
                 ' The box is cleared after every numeric command. Callers that read SendText.Text
                 ' afterwards get an empty string.
