@@ -130,8 +130,11 @@ Public Class Renrotor_Serial_StepByStep
                 End If
             End If
         End If
+        ' The message is decided on the form's thread. By then a power poll's tick has counted its
+        ' own x as 0 in Answer, so only an x in reply to the user's own command opens it.
         If InStr(Reply, "x") > 0 Then
             Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 If InStr(Answer, "x") = 0 Then Exit Sub
                                                  Message_FRM.Message1.Text = "### NOTAUS ###"
                                                  Message_FRM.Message2.Text = "NotausReset"
                                                  Message_FRM.Show()

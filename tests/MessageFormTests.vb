@@ -36,11 +36,18 @@ Public Class MessageFormTests
     End Sub
 
     <Fact>
-    Public Sub AnXReplyToThePowerPollOpensTheMessageToo()
+    Public Sub WithTheBoardStoppedAClosedMessageStaysClosedWhileThePowerPollRunsAndNotausResetGetsOK()
         Raise(Notaus(), "OnClick", EventArgs.Empty)
         Assert.True(WaitFor(Function() MessageForms().Length = 0))
-        Find(Form, "SendText").Text = "50"
-        CType(Find(Form, "chk_GetPowerState"), CheckBox).Checked = True
-        Assert.True(WaitFor(Function() MessageForms().Length > 0))
+        Dim PowerState As CheckBox = CType(Find(Form, "chk_GetPowerState"), CheckBox)
+        PowerState.Checked = True
+        Dim Logged As Func(Of Integer) = Function() Split(LogText(Form), "### NOTAUS ###").Length
+        Dim Before As Integer = Logged()
+        Assert.True(WaitFor(Function() Logged() >= Before + 3 OrElse MessageForms().Length > 0))
+        Assert.Empty(MessageForms())
+        PowerState.Checked = False
+        Click(Form, "NotausReset")
+        ' A poll that was under way when the box was unticked may still log its reply after reset/.
+        Assert.True(WaitFor(Function() Split(LogText(Form), "Send: reset/").Last().Contains("OK " & vbCrLf)))
     End Sub
 End Class
